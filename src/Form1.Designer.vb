@@ -1,5 +1,9 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form1
     Inherits System.Windows.Forms.Form
+
+    'Requise par le Concepteur Windows Form
+    Private components As System.ComponentModel.IContainer
 
     'REMARQUE : la procédure suivante est requise par le Concepteur Windows Form
     'Elle peut être modifiée à l'aide du Concepteur Windows Form.  
@@ -1691,4 +1695,62 @@ Partial Class Form1
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents SearchTb As System.Windows.Forms.TextBox
+    Friend WithEvents pic44 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox16 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents SearchBtn As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic42 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic41 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic20 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic19 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic18 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic17 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic16 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic15 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic14 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic13 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic12 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic11 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic10 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic9 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic37 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic6 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic7 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic8 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic5 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic38 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic4 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic3 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic2 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic1 As System.Windows.Forms.PictureBox
+    Friend WithEvents pic39 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox15 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox17 As System.Windows.Forms.PictureBox
+    Friend WithEvents Buttonrep As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Buttoni As System.Windows.Forms.Button
+    Friend WithEvents texti As System.Windows.Forms.TextBox
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents textrep As System.Windows.Forms.TextBox
+    Friend WithEvents icopic2 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents butico As System.Windows.Forms.Button
+    Friend WithEvents butexe As System.Windows.Forms.Button
+    Friend WithEvents textcheminexe As System.Windows.Forms.TextBox
+    Friend WithEvents Textcheminicon As System.Windows.Forms.TextBox
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents IconPicBox As System.Windows.Forms.PictureBox
 End Class

@@ -168,7 +168,7 @@ Partial Public Class Form1
         ' Exports the DriveIcons key to a .reg file in the current working directory before
         ' anything is changed. Window style 1 shows regedit, and True waits for it to finish, so
         ' the backup exists before the form is usable. Each start overwrites the previous backup.
-        wSH.run("regedit /e ""Sauvegarde-Disques-Icones.reg""" & "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons", 1, True)
+        wSH.run("regedit /e ""Sauvegarde-Disques-Icones.reg"" " & "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons", 1, True)
         ' Extraction du fichier ResHacker
         Dim AppDatas As String = My.Application.GetEnvironmentVariable("UserProfile") & "\AppData\local\DALVEZAIconDisque\"
         ' False overwrites any existing file instead of appending to it.
@@ -416,5 +416,8 @@ Partial Public Class Form1
     End Sub
 
 
-    Private WithEvents HttpStuff As HttpUtility.HttpwebrequestsMain
+    Private WithEvents HttpStuff As New HttpUtility.HttpwebrequestsMain
+    Private IcoList As New List(Of IconInfo)
+    Private F As String = My.Application.GetEnvironmentVariable("UserProfile") & "\AppData\local\DALVEZAIconDisque"
+    Private Key As Microsoft.Win32.RegistryKey
 End Class

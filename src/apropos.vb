@@ -1,0 +1,3 @@
+Public Class apropos
+    Inherits System.Windows.Forms.Form
+End Class
