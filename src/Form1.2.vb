@@ -39,7 +39,7 @@ Partial Public Class Form1
                 ' TextBox5 must hold a number. VB converts it and adds 1 before the save, so a
                 ' counter at 0 gives ExtractionIcone1.png first. The count carries over between
                 ' extractions, so later files do not overwrite earlier ones.
-                Pic.Image.Save(TextBox6.Text + "\ExtractionIcone" + TextBox5.Text + ".png")
+                Pic.Image.Save(Path.Combine(TextBox6.Text, "ExtractionIcone" + TextBox5.Text + ".png"))
                 'Envent des icones
                 AddHandler Pic.MouseEnter, AddressOf PB_Menter
                 AddHandler Pic.DoubleClick, AddressOf PB_doubleClick

@@ -93,8 +93,7 @@ Friend Class Dialogs
             DirectCast(Field(dialog, "fileNameComboBox"), ComboBox).Text = CStr(reply)
             DirectCast(Field(dialog, "openSaveButton"), Button).PerformClick()
         Else
-            Dim tree As Object = Field(dialog, "folderBrowserTreeView")
-            tree.GetType().GetMethod("set_SelectedPath", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(tree, {reply})
+            DirectCast(dialog, FolderBrowserDialog).SelectedPath = CStr(reply)
             DirectCast(Field(dialog, "okButton"), Button).PerformClick()
         End If
     End Sub

@@ -79,7 +79,7 @@ Namespace System.Drawing.IconLib
                 Marshal.Copy(locked.Scan0 + y * locked.Stride, pixels, y * w * 4, w * 4)
             Next
             image.UnlockBits(locked)
-            Dim maskStride As Integer = (w + 31) \ 32 * 4
+            Dim maskStride As Integer = ((w + 31) \ 32) * 4
             Using stream As New MemoryStream(), writer As New BinaryWriter(stream)
                 For Each value As Integer In {40, w, 2 * h}
                     writer.Write(value)

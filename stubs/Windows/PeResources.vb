@@ -128,7 +128,7 @@ Friend Class PeResources
     End Sub
 
     Private Shared Function Align(value As Integer, alignment As Integer) As Integer
-        Return (value + alignment - 1) \ alignment * alignment
+        Return ((value + alignment - 1) \ alignment) * alignment
     End Function
 
     ''' <summary>

@@ -41,12 +41,11 @@ Module Program
     Private Sub Export(writer As TextWriter, key As RegistryKey, name As String)
         writer.WriteLine()
         writer.WriteLine("[" & name & "]")
-        Dim values As New List(Of String)(key.GetValueNames())
-        ' The default value comes first, written as @.
-        values.Sort(StringComparer.OrdinalIgnoreCase)
-        For Each value As String In values
-            If key.GetValueKind(value) = RegistryValueKind.String Then
-                writer.WriteLine(If(value = "", "@", Quote(value)) & "=" & Quote(CStr(key.GetValue(value))))
+        ' The default value comes first, written as @ (Mono leaves it out of GetValueNames).
+        If TypeOf key.GetValue("") Is String Then writer.WriteLine("@=" & Quote(CStr(key.GetValue(""))))
+        For Each value As String In key.GetValueNames()
+            If value <> "" AndAlso key.GetValueKind(value) = RegistryValueKind.String Then
+                writer.WriteLine(Quote(value) & "=" & Quote(CStr(key.GetValue(value))))
             End If
         Next
         For Each subKey As String In key.GetSubKeyNames()

@@ -1,0 +1,44 @@
+Public Class ExeIconTests
+
+    Private Shared Function CopyOfRegedit() As String
+        Dim exe As String = Path.Combine(NewFolder(), "cible.exe")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "regedit.exe"), exe)
+        Return exe
+    End Function
+
+    <Fact>
+    Public Sub Appliquer_PutsTheChosenIconFirstInTheExe()
+        Dim exe As String = CopyOfRegedit()
+        Using form As Form1 = ShowForm1(), dialogs As New Dialogs(DialogResult.OK, DialogResult.OK, DialogResult.No)
+            Click(form.Button6)
+            form.textcheminexe.Text = exe
+            Click(form.Button6)
+            form.Textcheminicon.Text = Path.Combine(DataFolder, "red.ico")
+            Click(form.Button6)
+            Assert.Equal({"Tu dois renseigner le chemin d'un exe", "Tu dois renseigner le chemin d'un icône",
+                          "Redémarrer explorer pour effectuer les modifications !"}, dialogs.Messages)
+        End Using
+        Assert.Equal("regedit", Reflection.AssemblyName.GetAssemblyName(exe).Name)
+        Using form As Form1 = ShowForm1()
+            form.ExtractIcons(exe)
+            Dim picture As PictureBox = Assert.Single(form.FlowLayoutPanel1.Controls.Cast(Of PictureBox))
+            Assert.Equal(Color.Red.ToArgb(), DirectCast(picture.Image, Bitmap).GetPixel(16, 16).ToArgb())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InjectIcon_LeavesTheExeAsItWasWhenTheIconDoesNotFit()
+        Dim exe As String = CopyOfRegedit()
+        Dim before As Byte() = File.ReadAllBytes(exe)
+        Dim large As String = Path.Combine(NewFolder(), "large.ico")
+        Using bitmap As New Bitmap(256, 256)
+            Dim icon As New System.Drawing.IconLib.MultiIcon()
+            Dim image As System.Drawing.IconLib.SingleIcon = icon.Add("large")
+            image.CreateFrom(bitmap, System.Drawing.IconLib.IconOutputFormat.All)
+            image.Save(large)
+        End Using
+        IconChanger.InjectIcon(exe, large)
+        Assert.Equal(before, File.ReadAllBytes(exe))
+    End Sub
+
+End Class
