@@ -48,6 +48,7 @@ Public Class HttpwebrequestsMain
         SR = New IO.StreamReader(Stream)
 
         Html = SR.ReadToEnd
+        WebResp.Close()
 
         RaiseEvent Notify(Me, New Object() {"New Links", ParseLinks(Html)})
 

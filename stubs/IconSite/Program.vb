@@ -68,7 +68,7 @@ Module Program
             html.Append("<p>Your search - " & WebUtility.HtmlEncode(term) & " - did not match any icons.</p>")
         End If
         For Each name As String In icons
-            Dim link As String = "http://" & request.Url.Authority & "/icons/" & Uri.EscapeDataString(name)
+            Dim link As String = "http://" & request.UserHostName & "/icons/" & Uri.EscapeDataString(name)
             html.Append("<div class='downloadlinks'><img src='" & link & "' alt='" & WebUtility.HtmlEncode(name) & "'/>")
             html.Append("<a href='" & link & "' title='" & PngText & "'>PNG</a></div>")
         Next
