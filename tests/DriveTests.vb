@@ -10,6 +10,7 @@ Public Class DriveTests
             form.lstDrives.SelectedItem = "/"
             Assert.Equal("/", form.lblName.Text)
             Assert.Equal("Actif", form.Label2.Text)
+            Assert.Equal("Fixe", form.Label3.Text)
             Assert.Equal(New DriveInfo("/").DriveFormat, form.lblDriveFormat.Text)
             Assert.Matches("^\d+[.,]\d\d (Bytes|KB|MB|GB|TB)$", form.lblTotalFreeSpace.Text)
             Assert.True(form.Button2.Visible AndAlso form.Button3.Visible)

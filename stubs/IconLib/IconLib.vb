@@ -14,7 +14,7 @@ Namespace System.Drawing.IconLib
         Private ReadOnly _icons As New List(Of SingleIcon)
 
         Public Function Add(name As String) As SingleIcon
-            Dim icon As New SingleIcon(name)
+            Dim icon As New SingleIcon()
             _icons.Add(icon)
             Return icon
         End Function
@@ -22,11 +22,9 @@ Namespace System.Drawing.IconLib
 
     Public Class SingleIcon
         Private Shared ReadOnly Sizes As Integer() = {16, 24, 32, 48, 64, 128, 256}
-        Private ReadOnly _name As String
         Private ReadOnly _images As New List(Of Bitmap)
 
-        Friend Sub New(name As String)
-            _name = name
+        Friend Sub New()
         End Sub
 
         ''' <summary>Makes one 32-bit image of the bitmap at each size of the format.</summary>

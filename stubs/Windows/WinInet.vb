@@ -10,7 +10,7 @@ Public Class NativeMethods
 
     ''' <summary>
     ''' True, with the LAN flag, when this machine has a network interface that is up. The loopback
-    ''' interface counts: the icon-search stand-in listens there.
+    ''' interface counts, whose state Mono reports as Unknown: the icon-search stand-in listens there.
     ''' </summary>
     Public Shared Function InternetGetConnectedState(ByRef lpdwFlags As ConnectionState, ByVal dwReserved As Integer) As Boolean
         lpdwFlags = 0
