@@ -74,9 +74,7 @@ Friend Class Dialogs
             _answered.Add(form)
             Dim reply As Object = If(_answers.Count > 0, _answers.Dequeue(), Nothing)
             If form.GetType().Name = "MessageBoxForm" Then
-                SyncLock Messages
-                    Messages.Add(CStr(Field(form, "msgbox_text")))
-                End SyncLock
+                Messages.Add(CStr(Field(form, "msgbox_text")))
                 ' The box may run on another thread: it is closed on its own.
                 form.BeginInvoke(New Action(Sub() form.DialogResult = If(reply, DialogResult.Cancel)))
             Else

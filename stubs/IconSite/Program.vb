@@ -57,12 +57,11 @@ Module Program
         Dim term As String = If(request.QueryString("q"), "")
         Dim min As Integer = CInt(If(request.QueryString("min"), "0"))
         Dim max As Integer = CInt(If(request.QueryString("max"), Integer.MaxValue.ToString()))
-        Dim icons As List(Of String) = Directory.GetFiles(Folder, "*.png").
-            Select(AddressOf Path.GetFileName).
-            Where(Function(name) name.IndexOf(term, StringComparison.OrdinalIgnoreCase) >= 0).
-            Where(Function(name) PngWidth(Path.Combine(Folder, name)) >= min AndAlso PngWidth(Path.Combine(Folder, name)) <= max).
-            OrderBy(Function(name) name, StringComparer.Ordinal).
-            Skip(page * PageSize).Take(PageSize).ToList()
+        Dim icons As List(Of String) = (From file In Directory.GetFiles(Folder, "*.png")
+                                        Let name = Path.GetFileName(file), width = PngWidth(file)
+                                        Where name.IndexOf(term, StringComparison.OrdinalIgnoreCase) >= 0 AndAlso width >= min AndAlso width <= max
+                                        Order By name
+                                        Select name).Skip(page * PageSize).Take(PageSize).ToList()
         Dim html As New StringBuilder("<html><body>")
         If icons.Count = 0 Then
             html.Append("<p>Your search - " & WebUtility.HtmlEncode(term) & " - did not match any icons.</p>")
