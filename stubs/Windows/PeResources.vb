@@ -44,12 +44,7 @@ Friend Class PeResources
         _dataDirectories = _optionalHeader + If(BitConverter.ToUInt16(image, _optionalHeader) = &H20B, 112, 96)
         Dim resourceRva As Integer = BitConverter.ToInt32(image, _dataDirectories + 2 * 8)
         If resourceRva = 0 Then Return
-        For s As Integer = 0 To _sectionCount - 1
-            Dim va As Integer = SectionField(s, 12)
-            If resourceRva >= va AndAlso resourceRva < va + Math.Max(SectionField(s, 8), SectionField(s, 16)) Then
-                _resourceSection = s
-            End If
-        Next
+        _resourceSection = SectionOf(resourceRva)
         If _resourceSection >= 0 Then ReadDirectory(RvaToOffset(resourceRva), 0, 0, Nothing, Nothing)
     End Sub
 
@@ -89,14 +84,19 @@ Friend Class PeResources
         Put32(image, _sectionTable + section * 40 + offset, value)
     End Sub
 
-    Private Function RvaToOffset(rva As Integer) As Integer
+    ''' <summary>The section that holds the RVA, or -1.</summary>
+    Private Function SectionOf(rva As Integer) As Integer
         For s As Integer = 0 To _sectionCount - 1
             Dim va As Integer = SectionField(s, 12)
-            If rva >= va AndAlso rva < va + Math.Max(SectionField(s, 8), SectionField(s, 16)) Then
-                Return rva - va + SectionField(s, 20)
-            End If
+            If rva >= va AndAlso rva < va + Math.Max(SectionField(s, 8), SectionField(s, 16)) Then Return s
         Next
-        Throw New BadImageFormatException("RVA outside every section")
+        Return -1
+    End Function
+
+    Private Function RvaToOffset(rva As Integer) As Integer
+        Dim s As Integer = SectionOf(rva)
+        If s < 0 Then Throw New BadImageFormatException("RVA outside every section")
+        Return rva - SectionField(s, 12) + SectionField(s, 20)
     End Function
 
     Private Sub ReadDirectory(root As Integer, directory As Integer, level As Integer, type As Object, name As Object)
@@ -245,7 +245,7 @@ Friend Class PeResources
                 SetSectionField(image, s, 8, section.Length)
                 SetSectionField(image, s, 16, newRaw)
             End If
-            imageSize = Math.Max(imageSize, BitConverter.ToInt32(image, _sectionTable + s * 40 + 12) + Align(BitConverter.ToInt32(image, _sectionTable + s * 40 + 8), sectionAlignment))
+            imageSize = Math.Max(imageSize, SectionField(s, 12) + Align(If(s = _resourceSection, section.Length, SectionField(s, 8)), sectionAlignment))
         Next
         Put32(image, _optionalHeader + 8, BitConverter.ToInt32(_image, _optionalHeader + 8) + delta)
         Put32(image, _optionalHeader + 56, imageSize)
