@@ -2,8 +2,6 @@ Imports Microsoft.Win32
 
 Public Class DriveTests
 
-    Private Const DriveIcons As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons"
-
     <Fact>
     Public Sub SelectingADrive_ShowsItsInformation()
         Using form As Form1 = ShowForm1()

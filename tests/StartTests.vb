@@ -14,8 +14,6 @@ End Class
 
 Public Class BackupTests
 
-    Private Const DriveIcons As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons"
-
     <Fact>
     Public Sub Start_BacksUpTheDriveIconsKeyThroughRegedit()
         Dim workFolder As String = NewFolder()

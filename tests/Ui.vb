@@ -5,6 +5,7 @@ Imports System.Reflection
 ''' <summary>Drives Form1 as a user would, on the test's thread.</summary>
 Friend Module Ui
 
+    Public Const DriveIcons As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons"
     Public ReadOnly DataFolder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
 
     ''' <summary>A new folder under the system's temporary folder.</summary>
