@@ -4,7 +4,7 @@ Imports LorroRex.HttpUtility
 
 ''' <summary>
 ''' The icon-search stand-in, started on a free port with a catalogue of 50 "cat" icons of 128
-''' pixels and one "dog" icon of 64; http_proxy points the program at it.
+''' pixels (the last of 256) and one "dog" icon of 64; http_proxy points the program at it.
 ''' </summary>
 Public Class IconSiteFixture
     Implements IDisposable
@@ -14,7 +14,8 @@ Public Class IconSiteFixture
     Public Sub New()
         Dim catalogue As String = NewFolder()
         For i As Integer = 1 To 51
-            Using icon As New Bitmap(If(i = 51, 64, 128), If(i = 51, 64, 128))
+            Dim size As Integer = If(i = 51, 64, If(i = 50, 256, 128))
+            Using icon As New Bitmap(size, size)
                 icon.Save(Path.Combine(catalogue, If(i = 51, "dog.png", $"cat-{i:00}.png")), Imaging.ImageFormat.Png)
             End Using
         Next

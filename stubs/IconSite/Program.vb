@@ -80,7 +80,7 @@ Module Program
         Using stream As FileStream = File.OpenRead(fileName)
             stream.Read(header, 0, header.Length)
         End Using
-        Return header(16) << 24 Or header(17) << 16 Or header(18) << 8 Or header(19)
+        Return CInt(header(16)) << 24 Or CInt(header(17)) << 16 Or CInt(header(18)) << 8 Or header(19)
     End Function
 
 End Module
