@@ -386,7 +386,7 @@ Partial Public Class Form1
         ' The loop variable is typed PictureBox, so every child of the panel must be one.
         ' ExtractIcons adds only picture boxes, and Button4 clears the panel first.
         For Each oPB In FlowLayoutPanel1.Controls
-            If oPB.BorderStyle <> BorderStyle.None Then
+            If oPB IsNot sender AndAlso oPB.BorderStyle <> BorderStyle.None Then
                 oPB.BorderStyle = BorderStyle.None
             End If
         Next

@@ -12,6 +12,11 @@ Public Class ExtractTests
             Dim picture As PictureBox = Assert.Single(form.FlowLayoutPanel1.Controls.Cast(Of PictureBox))
             Assert.Equal(New Size(32, 32), picture.Size)
             Assert.Equal(Color.FromArgb(255, 0, 0, 255).ToArgb(), DirectCast(picture.Image, Bitmap).GetPixel(16, 16).ToArgb())
+            ' Entering a framed icon again keeps its window, so a double-click can land on it.
+            MouseEnter(picture)
+            Dim framed As IntPtr = picture.Handle
+            MouseEnter(picture)
+            Assert.Equal(framed, picture.Handle)
             DoubleClick(picture)
             Using image As New Bitmap(saved)
                 Assert.Equal(32, image.Width)
