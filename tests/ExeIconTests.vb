@@ -27,18 +27,27 @@ Public Class ExeIconTests
     End Sub
 
     <Fact>
-    Public Sub InjectIcon_LeavesTheExeAsItWasWhenTheIconDoesNotFit()
+    Public Sub InjectIcon_GrowsTheResourceSectionAndTheExeStillRuns()
         Dim exe As String = CopyOfRegedit()
-        Dim before As Byte() = File.ReadAllBytes(exe)
         Dim large As String = Path.Combine(NewFolder(), "large.ico")
-        Using bitmap As New Bitmap(256, 256)
+        Using bitmap As New Bitmap(256, 256), graphics As Graphics = Graphics.FromImage(bitmap)
+            graphics.Clear(Color.Orange)
             Dim icon As New System.Drawing.IconLib.MultiIcon()
             Dim image As System.Drawing.IconLib.SingleIcon = icon.Add("large")
             image.CreateFrom(bitmap, System.Drawing.IconLib.IconOutputFormat.All)
             image.Save(large)
         End Using
         IconChanger.InjectIcon(exe, large)
-        Assert.Equal(before, File.ReadAllBytes(exe))
+        ' Run with no arguments, the regedit stand-in exits with its usage code.
+        Using regedit As Process = Process.Start(New ProcessStartInfo(exe) With {.UseShellExecute = False, .RedirectStandardError = True})
+            regedit.WaitForExit()
+            Assert.Equal(2, regedit.ExitCode)
+        End Using
+        Using form As Form1 = ShowForm1()
+            form.ExtractIcons(exe)
+            Dim picture As PictureBox = Assert.Single(form.FlowLayoutPanel1.Controls.Cast(Of PictureBox))
+            Assert.Equal(Color.Orange.ToArgb(), DirectCast(picture.Image, Bitmap).GetPixel(16, 16).ToArgb())
+        End Using
     End Sub
 
 End Class

@@ -216,17 +216,20 @@ Friend Class PeResources
     End Sub
 
     ''' <summary>
-    ''' Writes the tree back into the resource section of fileName, moving the raw data that
-    ''' follows it and fixing the headers that point there. False, and the file left as it was,
-    ''' when the file has no resource section or the tree does not fit before the next section.
+    ''' Writes the tree back into the resource section of fileName, as Windows does: when the
+    ''' section outgrows the room before the next one, the sections after it move up, in the file
+    ''' and in memory, and the headers that point into them follow. False, and the file left as
+    ''' it was, when the file has no resource section.
     ''' </summary>
     Public Function Save(fileName As String) As Boolean
         If _resourceSection < 0 Then Return False
         Dim va As Integer = SectionField(_resourceSection, 12)
         Dim section As Byte() = BuildSection(va)
+        Dim sectionAlignment As Integer = BitConverter.ToInt32(_image, _optionalHeader + 32)
+        Dim shift As Integer = 0
         For s As Integer = 0 To _sectionCount - 1
             Dim otherVa As Integer = SectionField(s, 12)
-            If otherVa > va AndAlso va + section.Length > otherVa Then Return False
+            If otherVa > va Then shift = Math.Max(shift, Align(va + section.Length - otherVa, sectionAlignment))
         Next
         Dim oldStart As Integer = SectionField(_resourceSection, 20)
         Dim oldEnd As Integer = oldStart + SectionField(_resourceSection, 16)
@@ -237,15 +240,22 @@ Friend Class PeResources
         section.CopyTo(image, oldStart)
         Array.Copy(_image, oldEnd, image, oldStart + newRaw, _image.Length - oldEnd)
 
-        Dim sectionAlignment As Integer = BitConverter.ToInt32(_image, _optionalHeader + 32)
         Dim imageSize As Integer = 0
         For s As Integer = 0 To _sectionCount - 1
+            Dim newVa As Integer = SectionField(s, 12) + If(SectionField(s, 12) > va, shift, 0)
+            SetSectionField(image, s, 12, newVa)
             If s <> _resourceSection AndAlso SectionField(s, 20) >= oldEnd Then SetSectionField(image, s, 20, SectionField(s, 20) + delta)
             If s = _resourceSection Then
                 SetSectionField(image, s, 8, section.Length)
                 SetSectionField(image, s, 16, newRaw)
             End If
-            imageSize = Math.Max(imageSize, SectionField(s, 12) + Align(If(s = _resourceSection, section.Length, SectionField(s, 8)), sectionAlignment))
+            imageSize = Math.Max(imageSize, newVa + Align(If(s = _resourceSection, section.Length, SectionField(s, 8)), sectionAlignment))
+        Next
+        ' Every data directory but the certificate table, which holds a file offset, holds an RVA.
+        For d As Integer = 0 To BitConverter.ToInt32(_image, _dataDirectories - 4) - 1
+            Dim rva As Integer = BitConverter.ToInt32(_image, _dataDirectories + d * 8)
+            Dim holder As Integer = SectionOf(rva)
+            If d <> 4 AndAlso holder >= 0 AndAlso SectionField(holder, 12) > va Then Put32(image, _dataDirectories + d * 8, rva + shift)
         Next
         Put32(image, _optionalHeader + 8, BitConverter.ToInt32(_image, _optionalHeader + 8) + delta)
         Put32(image, _optionalHeader + 56, imageSize)
