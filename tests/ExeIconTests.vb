@@ -6,6 +6,15 @@ Public Class ExeIconTests
         Return exe
     End Function
 
+    ''' <summary>The exe's first icon, as the extraction tab shows it, is of that color.</summary>
+    Private Shared Sub AssertFirstIcon(exe As String, color As Color)
+        Using form As Form1 = ShowForm1()
+            form.ExtractIcons(exe)
+            Dim picture As PictureBox = Assert.Single(form.FlowLayoutPanel1.Controls.Cast(Of PictureBox))
+            Assert.Equal(color.ToArgb(), DirectCast(picture.Image, Bitmap).GetPixel(16, 16).ToArgb())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Appliquer_PutsTheChosenIconFirstInTheExe()
         Dim exe As String = CopyOfRegedit()
@@ -19,11 +28,7 @@ Public Class ExeIconTests
                           "Redémarrer explorer pour effectuer les modifications !"}, dialogs.Messages)
         End Using
         Assert.Equal("regedit", Reflection.AssemblyName.GetAssemblyName(exe).Name)
-        Using form As Form1 = ShowForm1()
-            form.ExtractIcons(exe)
-            Dim picture As PictureBox = Assert.Single(form.FlowLayoutPanel1.Controls.Cast(Of PictureBox))
-            Assert.Equal(Color.Red.ToArgb(), DirectCast(picture.Image, Bitmap).GetPixel(16, 16).ToArgb())
-        End Using
+        AssertFirstIcon(exe, Color.Red)
     End Sub
 
     <Fact>
@@ -43,11 +48,7 @@ Public Class ExeIconTests
             regedit.WaitForExit()
             Assert.Equal(2, regedit.ExitCode)
         End Using
-        Using form As Form1 = ShowForm1()
-            form.ExtractIcons(exe)
-            Dim picture As PictureBox = Assert.Single(form.FlowLayoutPanel1.Controls.Cast(Of PictureBox))
-            Assert.Equal(Color.Orange.ToArgb(), DirectCast(picture.Image, Bitmap).GetPixel(16, 16).ToArgb())
-        End Using
+        AssertFirstIcon(exe, Color.Orange)
     End Sub
 
 End Class
