@@ -157,7 +157,7 @@ Partial Public Class Form1
             PictureBox9.Visible = False
             PictureBox8.Visible = False
             'Recherche sur le net
-            HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + SearchTb.Text
+            HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + Uri.EscapeDataString(SearchTb.Text)
             HttpStuff.DoAction()
         Else
             System.Windows.Forms.MessageBox.Show("Pas de connection internet ou site hors service pour le moment !", "Erreur", System.Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -192,6 +192,8 @@ Partial Public Class Form1
             response = request.GetResponse()
         Catch ex As WebException
 
+            ' An error status comes with a response of its own, which holds its connection too.
+            If ex.Response IsNot Nothing Then ex.Response.Close()
             Return False
 
         End Try
@@ -207,7 +209,7 @@ Partial Public Class Form1
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         TextBox7.Text = TextBox7.Text + 1
-        HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + SearchTb.Text
+        HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + Uri.EscapeDataString(SearchTb.Text)
         HttpStuff.DoAction()
     End Sub
 
@@ -252,10 +254,19 @@ Partial Public Class Form1
             Dim bmp As Bitmap = Me.pic44.Image
             Dim mic As New MultiIcon
             Dim sicOut As SingleIcon = mic.Add(pic44.Text)
-            ' Builds the icon's images from the single preview bitmap for every output format
-            ' IconLib offers.
-            sicOut.CreateFrom(bmp, IconOutputFormat.All)
-            sicOut.Save(db)
+            ' The extension of the chosen name selects the format; .ico, or any other, writes an
+            ' icon.
+            Select Case Path.GetExtension(db).ToLower()
+                Case ".png" : bmp.Save(db, Imaging.ImageFormat.Png)
+                Case ".bmp" : bmp.Save(db, Imaging.ImageFormat.Bmp)
+                Case ".jpg" : bmp.Save(db, Imaging.ImageFormat.Jpeg)
+                Case ".gif" : bmp.Save(db, Imaging.ImageFormat.Gif)
+                Case Else
+                    ' Builds the icon's images from the single preview bitmap for every output
+                    ' format IconLib offers.
+                    sicOut.CreateFrom(bmp, IconOutputFormat.All)
+                    sicOut.Save(db)
+            End Select
 
             j = j + 1
 
@@ -380,7 +391,8 @@ Partial Public Class Form1
     Private Sub Button7_Click_1(sender As Object, e As EventArgs) Handles Button7.Click
 
         ' S'il y a déjà un desktop.ini;
-        If My.Computer.FileSystem.FileExists(textrep.Text & "\desktop.ini") Then
+        ' With no folder chosen, the path would name the root of the current drive.
+        If textrep.Text <> "" AndAlso My.Computer.FileSystem.FileExists(textrep.Text & "\desktop.ini") Then
             ' desktop.ini is usually hidden, system or read-only, so its attributes are reset
             ' first. The backup to desktop.txt overwrites any older backup and is made before the
             ' confirmation, even when the user then answers No.
@@ -498,13 +510,13 @@ Partial Public Class Form1
         If TextBox7.Text < 0 Then
             TextBox7.Text = 0
         End If
-        HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + SearchTb.Text
+        HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + Uri.EscapeDataString(SearchTb.Text)
         HttpStuff.DoAction()
     End Sub
 
     Private Sub Label7_Click(sender As Object, e As EventArgs) Handles Label7.Click
         TextBox7.Text = TextBox7.Text + 1
-        HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + SearchTb.Text
+        HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + Uri.EscapeDataString(SearchTb.Text)
         HttpStuff.DoAction()
     End Sub
 #End Region

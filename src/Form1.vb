@@ -34,6 +34,8 @@ Partial Public Class Form1
     ''' change.
     ''' </summary>
     Private Sub lstDrives_SelectedIndexChanged() Handles lstDrives.SelectedIndexChanged
+        ' Clearing the list, as the refresh picture does, leaves no drive selected.
+        If lstDrives.SelectedIndex = -1 Then Exit Sub
         ' Only direct children of the form are cleared. Labels nested inside tab pages or group
         ' boxes keep their text.
         For Each l As Control In Me.Controls
@@ -192,8 +194,8 @@ Partial Public Class Form1
     Private Sub Apliquer_Click(sender As System.Object, e As System.EventArgs) Handles Apliquer.Click
         ' Each drive letter keeps its own copy named IconeDisque plus the letter, e.g.
         ' IconeDisqueD.ico for drive D. The registry points at this copy, not at the file the user
-        ' picked.
-        If My.Computer.FileSystem.FileExists(F & "\IconeDisque" & TextBox2.Text & ".ico") = True Then
+        ' picked. The copy is replaced only when a new icon was picked.
+        If TextBox3.Text <> "" AndAlso My.Computer.FileSystem.FileExists(F & "\IconeDisque" & TextBox2.Text & ".ico") = True Then
             Kill(F & "\IconeDisque" & TextBox2.Text & ".ico")
         End If
         If TextBox3.Text <> "" Then
@@ -206,7 +208,9 @@ Partial Public Class Form1
             ' Both subkeys are created under HKLM, which needs administrator rights. Creating a
             ' key that already exists just opens it.
             Key = My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons\" & TextBox2.Text & "\DefaultIcon\")
+            Key.Close()
             Key = My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons\" & TextBox2.Text & "\DefaultLabel\")
+            Key.Close()
             ' If no icon was picked, no DefaultIcon value is written and only the label changes.
             If TextBox3.Text <> "" Then
                 ' The empty value name writes the key's default value, which is where Explorer
@@ -285,10 +289,12 @@ Partial Public Class Form1
             If editkey Is Nothing Then
                 MessageBox.Show("Pas d'icone detecté")
             Else
+                editkey.Close()
                 Key = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons\" & TextBox2.Text, True)
                 ' Removes only DefaultIcon and anything under it. The letter key and DefaultLabel
                 ' stay.
                 Key.DeleteSubKeyTree("DefaultIcon")
+                Key.Close()
                 Dim reponse As Long = MsgBox("Icone retiré ! Voulez vous redemarrer l'explorer pour afficher les modifications ?", MsgBoxStyle.YesNo)
                 If reponse = 6 Then
                     Call Restart()
@@ -312,8 +318,10 @@ Partial Public Class Form1
             If editkey Is Nothing Then
                 MessageBox.Show("Pas de Label detecté")
             Else
+                editkey.Close()
                 Key = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons\" & TextBox2.Text, True)
                 Key.DeleteSubKeyTree("DefaultLabel")
+                Key.Close()
                 Dim reponse As Long = MsgBox("Label changé ! Voulez vous redemarrer l'explorer pour afficher les modifications ?", MsgBoxStyle.YesNo)
                 If reponse = 6 Then
                     Call Restart()
@@ -332,6 +340,7 @@ Partial Public Class Form1
     End Sub
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
         FlowLayoutPanel1.Controls.Clear()
+        IcoList.Clear()
         FlowLayoutPanel1.Width = 444
         FlowLayoutPanel1.Height = 134
         PictureBox16.Visible = False
@@ -395,18 +404,28 @@ Partial Public Class Form1
     Private Sub PB_doubleClick(ByVal sender As Object, ByVal e As EventArgs)
         Me.Cursor = Cursors.AppStarting
         For Each ii As IconInfo In IcoList
-            ' This is set on every pass, so when the match is found it holds that entry's bitmap,
-            ' and that is what gets saved.
-            PictureBox6.Image = ii.IconImage.ToBitmap
             If ii.PbHash = CType(sender, PictureBox).GetHashCode Then
+                ' Only the double-clicked entry's bitmap is made, and that is what gets saved.
+                PictureBox6.Image = ii.IconImage.ToBitmap
                 Dim sfd As New SaveFileDialog
                 sfd.Title = "Sauvegarde du fichier"
                 sfd.FileName = "extraction icone"
                 sfd.Filter = "Fichier ico|*.ico|Fichier bmp|*.bmp|Fichier png|*.png|Fichier jpg|*.jpg|Fichier gif|*.gif"
                 If sfd.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    ' The chosen extension does not select an encoder; Save(String) writes the
-                    ' bitmap in its own format.
-                    PictureBox6.Image.Save(sfd.FileName)
+                    ' The extension of the chosen name selects the format; .ico writes the icon
+                    ' itself.
+                    Select Case Path.GetExtension(sfd.FileName).ToLower()
+                        Case ".ico"
+                            Using stream As New FileStream(sfd.FileName, FileMode.Create)
+                                ii.IconImage.Save(stream)
+                            End Using
+                        Case ".bmp" : PictureBox6.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
+                        Case ".jpg" : PictureBox6.Image.Save(sfd.FileName, Imaging.ImageFormat.Jpeg)
+                        Case ".gif" : PictureBox6.Image.Save(sfd.FileName, Imaging.ImageFormat.Gif)
+                        Case Else
+                            ' Save(String) writes the bitmap in its own format, PNG.
+                            PictureBox6.Image.Save(sfd.FileName)
+                    End Select
                 End If
             End If
         Next

@@ -12,6 +12,8 @@ Public Class DriveTests
             Assert.Equal(New DriveInfo("/").DriveFormat, form.lblDriveFormat.Text)
             Assert.Matches("^\d+[.,]\d\d (Bytes|KB|MB|GB|TB)$", form.lblTotalFreeSpace.Text)
             Assert.True(form.Button2.Visible AndAlso form.Button3.Visible)
+            ' No drive selected, as clearing the list leaves it (Mono's Clear raises no change).
+            form.lstDrives.SelectedIndex = -1
             form.lstDrives.Items.Clear()
             Click(form.PictureBox3)
             Assert.Contains("/", form.lstDrives.Items.Cast(Of String))
@@ -32,7 +34,7 @@ Public Class DriveTests
     <Fact>
     Public Sub SetThenRemoveIconAndLabel_WritesAndDeletesOnlyTheirOwnKeys()
         Try
-            Using form As Form1 = ShowForm1(), dialogs As New Dialogs(DialogResult.No, DialogResult.No, DialogResult.No, DialogResult.OK, DialogResult.OK)
+            Using form As Form1 = ShowForm1(), dialogs As New Dialogs(DialogResult.No, DialogResult.No, DialogResult.No, DialogResult.No, DialogResult.OK, DialogResult.OK)
                 form.lstDrives.SelectedItem = "/"
                 form.TextBox2.Text = "Y"
                 form.TextBox3.Text = Path.Combine(DataFolder, "test.ico")
@@ -42,6 +44,12 @@ Public Class DriveTests
                 Assert.Equal(File.ReadAllBytes(form.TextBox3.Text), File.ReadAllBytes(copy))
                 Assert.Equal(Path.GetFullPath(copy), Path.GetFullPath(CStr(Registry.GetValue("HKEY_LOCAL_MACHINE\" & DriveIcons & "\Y\DefaultIcon", "", Nothing)).Replace("\", "/")))
                 Assert.Equal("Mon disque", Registry.GetValue("HKEY_LOCAL_MACHINE\" & DriveIcons & "\Y\DefaultLabel", "", Nothing))
+                ' Only a new label, no icon picked: the icon's copy stays.
+                form.TextBox3.Text = ""
+                form.TextBox1.Text = "Autre"
+                Click(form.Apliquer)
+                Assert.True(File.Exists(copy))
+                Assert.Equal("Autre", Registry.GetValue("HKEY_LOCAL_MACHINE\" & DriveIcons & "\Y\DefaultLabel", "", Nothing))
 
                 Click(form.Button2)
                 Assert.Null(Registry.LocalMachine.OpenSubKey(DriveIcons & "\Y\DefaultIcon"))
@@ -53,6 +61,7 @@ Public Class DriveTests
                 Click(form.Button2)
                 Click(form.Button3)
                 Assert.Equal({"Icone changé ! Voulez vous redemarrer l'explorer pour afficher les modifications ?",
+                              "Icone changé ! Voulez vous redemarrer l'explorer pour afficher les modifications ?",
                               "Icone retiré ! Voulez vous redemarrer l'explorer pour afficher les modifications ?",
                               "Label changé ! Voulez vous redemarrer l'explorer pour afficher les modifications ?",
                               "Pas d'icone detecté", "Pas de Label detecté"}, dialogs.Messages)

@@ -6,7 +6,8 @@ Public Class ExtractTests
     <Fact>
     Public Sub ExtractIcons_ShowsOnePicturePerIconAndSavesTheDoubleClickedOne()
         Dim saved As String = Path.Combine(NewFolder(), "extraction.png")
-        Using form As Form1 = ShowForm1(), dialogs As New Dialogs(WithIcon, saved)
+        Dim savedIco As String = Path.ChangeExtension(saved, ".ico")
+        Using form As Form1 = ShowForm1(), dialogs As New Dialogs(WithIcon, saved, savedIco)
             Click(form.Button4)
             Assert.Equal(WithIcon, form.TextBox4.Text)
             Dim picture As PictureBox = Assert.Single(form.FlowLayoutPanel1.Controls.Cast(Of PictureBox))
@@ -20,6 +21,10 @@ Public Class ExtractTests
             DoubleClick(picture)
             Using image As New Bitmap(saved)
                 Assert.Equal(32, image.Width)
+            End Using
+            DoubleClick(picture)
+            Using icon As New Icon(savedIco), image As Bitmap = icon.ToBitmap()
+                Assert.Equal(Color.FromArgb(255, 0, 0, 255).ToArgb(), image.GetPixel(16, 16).ToArgb())
             End Using
             form.ExtractIcons(WithoutIcon)
             Assert.Single(form.FlowLayoutPanel1.Controls.Cast(Of PictureBox))

@@ -1,13 +1,18 @@
 Public Class SaveIconTests
 
     <Fact>
-    Public Sub DoubleClickOnThePreview_SavesAnIcoOfEverySize()
+    Public Sub DoubleClickOnThePreview_SavesAnIcoOfEverySizeOrThePngAsked()
         Dim saved As String = Path.Combine(NewFolder(), "chat.ico")
-        Using form As Form1 = ShowForm1(), dialogs As New Dialogs(saved), found As New Bitmap(128, 128)
+        Dim savedPng As String = Path.ChangeExtension(saved, ".png")
+        Using form As Form1 = ShowForm1(), dialogs As New Dialogs(saved, savedPng), found As New Bitmap(128, 128)
             Graphics.FromImage(found).Clear(Color.Green)
             form.pic1.Image = found
             Click(form.pic1)
             DoubleClick(form.pic44)
+            DoubleClick(form.pic44)
+        End Using
+        Using png As Image = Image.FromFile(savedPng)
+            Assert.Equal(Imaging.ImageFormat.Png, png.RawFormat)
         End Using
         Dim ico As Byte() = File.ReadAllBytes(saved)
         Dim count As Integer = BitConverter.ToUInt16(ico, 4)

@@ -43,12 +43,20 @@ Public Class HttpwebrequestsMain
 
         ' Recherche Icones dans www.iconfinder.com
         WebReq = Net.HttpWebRequest.Create("http://www.iconfinder.com/search" & Me.SearchString & "&min=128&max=256&updatesize=1")
-        WebResp = WebReq.GetResponse()
-        Stream = WebResp.GetResponseStream
-        SR = New IO.StreamReader(Stream)
+        Try
+            WebResp = WebReq.GetResponse()
+            Stream = WebResp.GetResponseStream
+            SR = New IO.StreamReader(Stream)
 
-        Html = SR.ReadToEnd
-        WebResp.Close()
+            Html = SR.ReadToEnd
+            WebResp.Close()
+        Catch ex As Net.WebException
+            ' Network down or an error status: this thread ends here, not the program.
+            If ex.Response IsNot Nothing Then ex.Response.Close()
+            MsgBox("Pas de connection internet ou site hors service pour le moment !", MsgBoxStyle.Critical, "Erreur")
+            RaiseEvent Notify(Me, New Object() {"Finished Searching"})
+            Return
+        End Try
 
         RaiseEvent Notify(Me, New Object() {"New Links", ParseLinks(Html)})
 
