@@ -256,17 +256,15 @@ Partial Public Class Form1
             Dim sicOut As SingleIcon = mic.Add(pic44.Text)
             ' The extension of the chosen name selects the format; .ico, or any other, writes an
             ' icon.
-            Select Case Path.GetExtension(db).ToLower()
-                Case ".png" : bmp.Save(db, Imaging.ImageFormat.Png)
-                Case ".bmp" : bmp.Save(db, Imaging.ImageFormat.Bmp)
-                Case ".jpg" : bmp.Save(db, Imaging.ImageFormat.Jpeg)
-                Case ".gif" : bmp.Save(db, Imaging.ImageFormat.Gif)
-                Case Else
-                    ' Builds the icon's images from the single preview bitmap for every output
-                    ' format IconLib offers.
-                    sicOut.CreateFrom(bmp, IconOutputFormat.All)
-                    sicOut.Save(db)
-            End Select
+            Dim format As Imaging.ImageFormat = ImageFormatOf(db)
+            If format IsNot Nothing Then
+                bmp.Save(db, format)
+            Else
+                ' Builds the icon's images from the single preview bitmap for every output format
+                ' IconLib offers.
+                sicOut.CreateFrom(bmp, IconOutputFormat.All)
+                sicOut.Save(db)
+            End If
 
             j = j + 1
 

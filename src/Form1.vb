@@ -145,6 +145,19 @@ Partial Public Class Form1
         Next i
         Return num_bytes.ToString(format_str) & " Bytes"
     End Function
+    ''' <summary>
+    ''' The image format that a file name's extension asks for: .png, .bmp, .jpg or .gif. Nothing
+    ''' for .ico or any other extension, which each caller saves in its own default way.
+    ''' </summary>
+    Private Shared Function ImageFormatOf(ByVal fileName As String) As Imaging.ImageFormat
+        Select Case Path.GetExtension(fileName).ToLower()
+            Case ".png" : Return Imaging.ImageFormat.Png
+            Case ".bmp" : Return Imaging.ImageFormat.Bmp
+            Case ".jpg" : Return Imaging.ImageFormat.Jpeg
+            Case ".gif" : Return Imaging.ImageFormat.Gif
+        End Select
+        Return Nothing
+    End Function
     Public Shared Function getFrameworkVersion() As String
         Dim FWVersion As String = Environment.Version.ToString
         ' This compares text, not numbers. Environment.Version is the runtime version, e.g.
@@ -413,19 +426,14 @@ Partial Public Class Form1
                 sfd.Filter = "Fichier ico|*.ico|Fichier bmp|*.bmp|Fichier png|*.png|Fichier jpg|*.jpg|Fichier gif|*.gif"
                 If sfd.ShowDialog = Windows.Forms.DialogResult.OK Then
                     ' The extension of the chosen name selects the format; .ico writes the icon
-                    ' itself.
-                    Select Case Path.GetExtension(sfd.FileName).ToLower()
-                        Case ".ico"
-                            Using stream As New FileStream(sfd.FileName, FileMode.Create)
-                                ii.IconImage.Save(stream)
-                            End Using
-                        Case ".bmp" : PictureBox6.Image.Save(sfd.FileName, Imaging.ImageFormat.Bmp)
-                        Case ".jpg" : PictureBox6.Image.Save(sfd.FileName, Imaging.ImageFormat.Jpeg)
-                        Case ".gif" : PictureBox6.Image.Save(sfd.FileName, Imaging.ImageFormat.Gif)
-                        Case Else
-                            ' Save(String) writes the bitmap in its own format, PNG.
-                            PictureBox6.Image.Save(sfd.FileName)
-                    End Select
+                    ' itself, and any other extension gets PNG.
+                    If Path.GetExtension(sfd.FileName).ToLower() = ".ico" Then
+                        Using stream As New FileStream(sfd.FileName, FileMode.Create)
+                            ii.IconImage.Save(stream)
+                        End Using
+                    Else
+                        PictureBox6.Image.Save(sfd.FileName, If(ImageFormatOf(sfd.FileName), Imaging.ImageFormat.Png))
+                    End If
                 End If
             End If
         Next
