@@ -157,7 +157,7 @@ Partial Public Class Form1
             PictureBox9.Visible = False
             PictureBox8.Visible = False
             'Recherche sur le net
-            HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + Uri.EscapeDataString(SearchTb.Text)
+            HttpStuff.SearchString = "/" + TextBox7.Text + "/?q=" + Uri.EscapeDataString(SearchTb.Text)
             HttpStuff.DoAction()
         Else
             System.Windows.Forms.MessageBox.Show("Pas de connection internet ou site hors service pour le moment !", "Erreur", System.Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -209,7 +209,7 @@ Partial Public Class Form1
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         TextBox7.Text = TextBox7.Text + 1
-        HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + Uri.EscapeDataString(SearchTb.Text)
+        HttpStuff.SearchString = "/" + TextBox7.Text + "/?q=" + Uri.EscapeDataString(SearchTb.Text)
         HttpStuff.DoAction()
     End Sub
 
@@ -508,13 +508,13 @@ Partial Public Class Form1
         If TextBox7.Text < 0 Then
             TextBox7.Text = 0
         End If
-        HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + Uri.EscapeDataString(SearchTb.Text)
+        HttpStuff.SearchString = "/" + TextBox7.Text + "/?q=" + Uri.EscapeDataString(SearchTb.Text)
         HttpStuff.DoAction()
     End Sub
 
     Private Sub Label7_Click(sender As Object, e As EventArgs) Handles Label7.Click
         TextBox7.Text = TextBox7.Text + 1
-        HttpStuff.SearchString = Chr(47) + TextBox7.Text + Chr(47) + "?q=" + Uri.EscapeDataString(SearchTb.Text)
+        HttpStuff.SearchString = "/" + TextBox7.Text + "/?q=" + Uri.EscapeDataString(SearchTb.Text)
         HttpStuff.DoAction()
     End Sub
 #End Region

@@ -234,8 +234,7 @@ Partial Public Class Form1
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons\" & TextBox2.Text & "\DefaultLabel\", "", TextBox1.Text)
             End If
             Dim reponse As Long = MsgBox("Icone changé ! Voulez vous redemarrer l'explorer pour afficher les modifications ?", MsgBoxStyle.YesNo)
-            ' 6 is MsgBoxResult.Yes.
-            If reponse = 6 Then
+            If reponse = vbYes Then
                 Call Restart()
             Else
             End If
@@ -309,7 +308,7 @@ Partial Public Class Form1
                 Key.DeleteSubKeyTree("DefaultIcon")
                 Key.Close()
                 Dim reponse As Long = MsgBox("Icone retiré ! Voulez vous redemarrer l'explorer pour afficher les modifications ?", MsgBoxStyle.YesNo)
-                If reponse = 6 Then
+                If reponse = vbYes Then
                     Call Restart()
                 Else
                 End If
@@ -336,7 +335,7 @@ Partial Public Class Form1
                 Key.DeleteSubKeyTree("DefaultLabel")
                 Key.Close()
                 Dim reponse As Long = MsgBox("Label changé ! Voulez vous redemarrer l'explorer pour afficher les modifications ?", MsgBoxStyle.YesNo)
-                If reponse = 6 Then
+                If reponse = vbYes Then
                     Call Restart()
                 Else
                 End If
