@@ -23,11 +23,11 @@ Partial Public Class Form1
     Public Sub ExtractIcons2(ByVal xPath As String) 'Je demande de renseigner le chemin d'enregistrement des icônes
         Dim newdialog As New FolderBrowserDialog
         If newdialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            TextBox6.Text = newdialog.SelectedPath.ToString
+            TextBox6.Text = newdialog.SelectedPath
             ' ExtractIcon with index -1 returns the number of icons in the file instead of a
             ' handle. With zero icons the loop does not run, but the completion message still
             ' appears.
-            Dim xIconsCount As Integer = CInt(ExtractIcon(IntPtr.Zero, xPath, -1))
+            Dim xIconsCount As Integer = ExtractIcon(IntPtr.Zero, xPath, -1)
             For i As Integer = 0 To xIconsCount - 1
                 Dim xIcon As Icon = Icon.FromHandle(ExtractIcon(IntPtr.Zero, xPath, i))
                 Dim Pic As New PictureBox With {.Size = xIcon.Size, .SizeMode = PictureBoxSizeMode.CenterImage, .Image = xIcon.ToBitmap}
@@ -244,29 +244,21 @@ Partial Public Class Form1
         sfd.Filter = "Fichier ico|*.ico|Fichier png|*.png|Fichier bmp|*.bmp|Fichier jpg|*.jpg|Fichier gif|*.gif"
 
         If sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim db As String = sfd.FileName
-            Dim j As Integer = 0
-            Dim fichexp As Byte() = Nothing
-
-            Dim wc As WebClient = Nothing
-            wc = New System.Net.WebClient()
-
+            Dim fileName As String = sfd.FileName
             Dim bmp As Bitmap = Me.pic44.Image
             Dim mic As New MultiIcon
             Dim sicOut As SingleIcon = mic.Add(pic44.Text)
             ' The extension of the chosen name selects the format; .ico, or any other, writes an
             ' icon.
-            Dim format As Imaging.ImageFormat = ImageFormatOf(db)
+            Dim format As Imaging.ImageFormat = ImageFormatOf(fileName)
             If format IsNot Nothing Then
-                bmp.Save(db, format)
+                bmp.Save(fileName, format)
             Else
                 ' Builds the icon's images from the single preview bitmap for every output format
                 ' IconLib offers.
                 sicOut.CreateFrom(bmp, IconOutputFormat.All)
-                sicOut.Save(db)
+                sicOut.Save(fileName)
             End If
-
-            j = j + 1
 
         End If
     End Sub
@@ -278,13 +270,12 @@ Partial Public Class Form1
     Private Sub butico_Click(sender As Object, e As EventArgs) Handles butico.Click
         Dim loadFileDialog As New OpenFileDialog
 
-        loadFileDialog.DefaultExt = ("ico")
+        loadFileDialog.DefaultExt = "ico"
         loadFileDialog.Filter = "Fichier ico (*.ico*)|*.ico*"
         loadFileDialog.FilterIndex = 1
         loadFileDialog.FileName = ""
 
         If loadFileDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            Textcheminicon.Text = loadFileDialog.FileName
             Textcheminicon.Text = loadFileDialog.FileName
             Dim ico As New Icon(loadFileDialog.FileName)
             Dim icobmp As New Bitmap(ico.ToBitmap)
@@ -299,12 +290,11 @@ Partial Public Class Form1
     'ON RENSEIGNE LE CHEMIN DU FICHIER
     Private Sub butexe_Click(sender As Object, e As EventArgs) Handles butexe.Click
         Dim loadFileDialog As New OpenFileDialog
-        loadFileDialog.DefaultExt = ("exe")
+        loadFileDialog.DefaultExt = "exe"
         loadFileDialog.Filter = "Fichier exe (*.exe*)|*.exe*"
         loadFileDialog.FilterIndex = 1
         loadFileDialog.FileName = ""
         If loadFileDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            textcheminexe.Text = loadFileDialog.FileName
             textcheminexe.Text = loadFileDialog.FileName
         Else
             ' Operation was cancelled
@@ -350,13 +340,12 @@ Partial Public Class Form1
     Private Sub Buttoni_Click(sender As Object, e As EventArgs) Handles Buttoni.Click
         Dim loadFileDialog As New OpenFileDialog
 
-        loadFileDialog.DefaultExt = ("ico")
+        loadFileDialog.DefaultExt = "ico"
         loadFileDialog.Filter = "Fichier ico (*.ico*)|*.ico*"
         loadFileDialog.FilterIndex = 1
         loadFileDialog.FileName = ""
 
         If loadFileDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            texti.Text = loadFileDialog.FileName
             texti.Text = loadFileDialog.FileName
             Dim ico As New Icon(loadFileDialog.FileName)
             Dim icobmp As New Bitmap(ico.ToBitmap)
@@ -406,7 +395,6 @@ Partial Public Class Form1
 
                         Dim ff As New FolderIcons.FolderIcon(textrep.Text)
                         ff.CreateFolderIcon(texti.Text, "DALVEZA Icon")
-                        ff = Nothing
 
                         Dim msg As Long
                         msg = MsgBox("Icone changé ! Voulez vous redemarrer l'explorer pour afficher les modifications ?", MsgBoxStyle.YesNo)
