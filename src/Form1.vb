@@ -40,7 +40,7 @@ Partial Public Class Form1
         ' boxes keep their text.
         For Each l As Control In Me.Controls
             If l.Name.StartsWith("lbl") AndAlso TypeOf l Is Label Then
-                DirectCast(l, Label).Text = ""
+                l.Text = ""
             End If
         Next
         Dim drives As DriveInfo = New DriveInfo(lstDrives.Text)
@@ -364,7 +364,7 @@ Partial Public Class Form1
             If dlgOpen.ShowDialog() = DialogResult.OK Then
                 ' Only the first selected file is shown here, but every selected file is extracted
                 ' below.
-                TextBox4.Text = dlgOpen.FileName.ToString
+                TextBox4.Text = dlgOpen.FileName
                 For Each sFileName As String In dlgOpen.FileNames
                     Call ExtractIcons(sFileName)
                 Next
