@@ -158,7 +158,7 @@ Partial Public Class Form1
         End Select
         Return Nothing
     End Function
-    Public Shared Function getFrameworkVersion() As String
+    Public Shared Sub getFrameworkVersion()
         Dim FWVersion As String = Environment.Version.ToString
         ' This compares text, not numbers. Environment.Version is the runtime version, e.g.
         ' "4.0.30319" is not below "4", but "2.0.50727" is.
@@ -166,7 +166,7 @@ Partial Public Class Form1
             MsgBox("Ta version de framework est la '' " & FWVersion & " '' ... Il est possible que l'utilitaire ne fonctionne pas correctement !", MsgBoxStyle.Critical)
             System.Diagnostics.Process.Start("iexplore", "http://www.microsoft.com/fr-fr/download/details.aspx?id=17851")
         End If
-    End Function
+    End Sub
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Windows 7 reports version 6.1. Close does not leave this handler, so the steps below
         ' still run.
