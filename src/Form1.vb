@@ -43,8 +43,8 @@ Partial Public Class Form1
                 l.Text = ""
             End If
         Next
-        Dim drives As DriveInfo = New DriveInfo(lstDrives.Text)
-        lblName.Text = drives.Name
+        Dim drive As DriveInfo = New DriveInfo(lstDrives.Text)
+        lblName.Text = drive.Name
         ' Turns the root name into the bare letter used as the subkey name under DriveIcons. A
         ' name outside A:\ to Z:\ leaves TextBox2 as it was.
         If lblName.Text = "C:\" Then
@@ -100,7 +100,7 @@ Partial Public Class Form1
         ElseIf lblName.Text = "Z:\" Then
             TextBox2.Text = "Z"
         End If
-        lblIsReady.Text = drives.IsReady.ToString()
+        lblIsReady.Text = drive.IsReady.ToString()
         ' Compares the Boolean's string form, so this matches the text "False", not a
         ' culture-specific word.
         If lblIsReady.Text = "False" Then
@@ -108,7 +108,7 @@ Partial Public Class Form1
         Else
             Label2.Text = "Actif"
         End If
-        lblDriveType.Text = drives.DriveType.ToString()
+        lblDriveType.Text = drive.DriveType.ToString()
         ' Matches the English DriveType enum names. Any other type is shown untranslated.
         If lblDriveType.Text = "Fixed" Then
             Label3.Text = "Fixe"
@@ -119,9 +119,9 @@ Partial Public Class Form1
         End If
         ' DriveFormat and TotalFreeSpace throw on a drive that is not ready, so they are read only
         ' when IsReady is True.
-        If drives.IsReady = True Then
-            lblDriveFormat.Text = drives.DriveFormat
-            lblTotalFreeSpace.Text = FormatBytes(drives.TotalFreeSpace)
+        If drive.IsReady = True Then
+            lblDriveFormat.Text = drive.DriveFormat
+            lblTotalFreeSpace.Text = FormatBytes(drive.TotalFreeSpace)
         End If
         Button2.Visible = True
         Button3.Visible = True
@@ -177,7 +177,7 @@ Partial Public Class Form1
         Call getFrameworkVersion()
         pic44.SizeMode = PictureBoxSizeMode.StretchImage
         ' Folder that holds the copied icons. Creating it again when it exists does nothing.
-        My.Computer.FileSystem.CreateDirectory(F)
+        My.Computer.FileSystem.CreateDirectory(IconFolder)
         'Backup reg avant modification
         Dim wSH As Object = CreateObject("WSCript.Shell")
         ' Exports the DriveIcons key to a .reg file in the current working directory before
@@ -195,10 +195,10 @@ Partial Public Class Form1
         DlgOpenFile.Filter = "Fichier ico (*.ico)|*.ico"
         DlgOpenFile.FilterIndex = 1
         If DlgOpenFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim MaVariable As String
-            MaVariable = DlgOpenFile.FileName
-            TextBox3.Text = MaVariable
-            PictureBox1.ImageLocation = MaVariable
+            Dim CheminIcone As String
+            CheminIcone = DlgOpenFile.FileName
+            TextBox3.Text = CheminIcone
+            PictureBox1.ImageLocation = CheminIcone
             Apliquer.Enabled = True
         Else
             Exit Sub
@@ -208,16 +208,16 @@ Partial Public Class Form1
         ' Each drive letter keeps its own copy named IconeDisque plus the letter, e.g.
         ' IconeDisqueD.ico for drive D. The registry points at this copy, not at the file the user
         ' picked. The copy is replaced only when a new icon was picked.
-        If TextBox3.Text <> "" AndAlso My.Computer.FileSystem.FileExists(F & "\IconeDisque" & TextBox2.Text & ".ico") = True Then
-            Kill(F & "\IconeDisque" & TextBox2.Text & ".ico")
+        If TextBox3.Text <> "" AndAlso My.Computer.FileSystem.FileExists(IconFolder & "\IconeDisque" & TextBox2.Text & ".ico") = True Then
+            Kill(IconFolder & "\IconeDisque" & TextBox2.Text & ".ico")
         End If
         If TextBox3.Text <> "" Then
-            FileCopy(TextBox3.Text, F + "\IconeDisque" & TextBox2.Text & ".ico")
+            FileCopy(TextBox3.Text, IconFolder + "\IconeDisque" & TextBox2.Text & ".ico")
         End If
         If TextBox2.Text = "" Then
             MsgBox("Tu dois selectionner un lecteur")
         Else
-            Dim ChemioneDisk As String = F & "\IconeDisque" & TextBox2.Text & ".ico"
+            Dim CheminIconeDisque As String = IconFolder & "\IconeDisque" & TextBox2.Text & ".ico"
             ' Both subkeys are created under HKLM, which needs administrator rights. Creating a
             ' key that already exists just opens it.
             Key = My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons\" & TextBox2.Text & "\DefaultIcon\")
@@ -228,7 +228,7 @@ Partial Public Class Form1
             If TextBox3.Text <> "" Then
                 ' The empty value name writes the key's default value, which is where Explorer
                 ' reads the icon path and label.
-                My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons\" & TextBox2.Text & "\DefaultIcon\", "", ChemioneDisk)
+                My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons\" & TextBox2.Text & "\DefaultIcon\", "", CheminIconeDisque)
             End If
             If TextBox1.Text <> "" Then
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\DriveIcons\" & TextBox2.Text & "\DefaultLabel\", "", TextBox1.Text)
@@ -444,6 +444,6 @@ Partial Public Class Form1
 
     Private WithEvents HttpStuff As New HttpUtility.HttpwebrequestsMain
     Private IcoList As New List(Of IconInfo)
-    Private F As String = My.Application.GetEnvironmentVariable("UserProfile") & "\AppData\local\DALVEZAIconDisque"
+    Private IconFolder As String = My.Application.GetEnvironmentVariable("UserProfile") & "\AppData\local\DALVEZAIconDisque"
     Private Key As Microsoft.Win32.RegistryKey
 End Class
