@@ -20,7 +20,7 @@ Partial Public Class Form1
         Public PbHash As Integer
     End Structure
 
-    Public Sub ExtractIcons2(ByVal xPath As String) 'Je demande de renseigner le chemin d'enregistrement des icônes
+    Public Sub ExtractIconsToFolder(ByVal xPath As String) 'Je demande de renseigner le chemin d'enregistrement des icônes
         Dim newdialog As New FolderBrowserDialog
         If newdialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             TextBox6.Text = newdialog.SelectedPath
@@ -41,7 +41,7 @@ Partial Public Class Form1
                 ' extractions, so later files do not overwrite earlier ones.
                 Pic.Image.Save(Path.Combine(TextBox6.Text, "ExtractionIcone" + TextBox5.Text + ".png"))
                 'Envent des icones
-                AddHandler Pic.MouseEnter, AddressOf PB_Menter
+                AddHandler Pic.MouseEnter, AddressOf PB_Mouseenter
                 AddHandler Pic.DoubleClick, AddressOf PB_doubleClick
             Next
             MsgBox("toutes les icônes sont dans le dossier renseigner")
@@ -55,7 +55,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs)
-        ExtractIcons2(TextBox4.Text)
+        ExtractIconsToFolder(TextBox4.Text)
     End Sub
 
     Private Sub ExtraireToutesLesIconesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExtraireToutesLesIconesToolStripMenuItem.Click
@@ -63,7 +63,7 @@ Partial Public Class Form1
             MsgBox("Aucun fichier renseigné !")
             Exit Sub
         Else
-            ExtractIcons2(TextBox4.Text)
+            ExtractIconsToFolder(TextBox4.Text)
         End If
     End Sub
 

@@ -390,7 +390,7 @@ Partial Public Class Form1
             ' PB_doubleClick matches against the clicked sender.
             IcoList.Add(New IconInfo With {.IconImage = Ico, .PbHash = pb.GetHashCode})
             FlowLayoutPanel1.Controls.Add(pb)
-            AddHandler pb.MouseEnter, AddressOf PB_Menter
+            AddHandler pb.MouseEnter, AddressOf PB_Mouseenter
             AddHandler pb.DoubleClick, AddressOf PB_doubleClick
             AddHandler pb.MouseMove, AddressOf PB_Mousemove
             AddHandler pb.MouseLeave, AddressOf PB_Mouseleave
@@ -402,7 +402,7 @@ Partial Public Class Form1
     Public Sub PB_Mouseleave(ByVal sender As Object, ByVal e As EventArgs)
         Me.Cursor = Cursors.Default
     End Sub
-    Public Sub PB_Menter(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub PB_Mouseenter(ByVal sender As Object, ByVal e As EventArgs)
         Dim oPB As PictureBox
         ' The loop variable is typed PictureBox, so every child of the panel must be one.
         ' ExtractIcons adds only picture boxes, and Button4 clears the panel first.
