@@ -89,9 +89,9 @@ Partial Public Class Form1
             ' Only "New Links" is acted on here.
             Select Case Parameters(0)
                 Case "New Links"
-                    Dim Links As Integer = 0
+                    Dim LinkCount As Integer = 0
                     For Each Link As Object In Parameters(1)
-                        Links += 1
+                        LinkCount += 1
                     Next
                     'Les séxiones sont dessus et prennent les images
                     Dim sections As PictureBox() = {pic1, pic2, pic3, pic4, pic5, pic6, pic7, pic8, pic9, pic10, pic11, pic12, pic13, pic14, pic15, pic16, pic17, pic18, pic19, pic20, pic21, pic22, pic23, pic24, pic25, pic26, pic27, pic28, pic29, pic30, pic31, pic32, pic33, pic34, pic35, pic36, pic37, pic39, pic40, pic38, pic41, pic42}
@@ -103,7 +103,7 @@ Partial Public Class Form1
                     Next
                     Dim i As Integer : i = 0
                     ' Slots fill in array order, which places pic39 and pic40 before pic38.
-                    For xy As Integer = 0 To Links - 1
+                    For xy As Integer = 0 To LinkCount - 1
                         sections(xy).SizeMode = PictureBoxSizeMode.StretchImage
                         sections(xy).ImageLocation = Parameters(1)(xy)
 
@@ -393,8 +393,8 @@ Partial Public Class Form1
                 If textrep.Text.Length > 0 Then
                     If System.IO.File.Exists(texti.Text) Then
 
-                        Dim ff As New FolderIcons.FolderIcon(textrep.Text)
-                        ff.CreateFolderIcon(texti.Text, "DALVEZA Icon")
+                        Dim folderIcon As New FolderIcons.FolderIcon(textrep.Text)
+                        folderIcon.CreateFolderIcon(texti.Text, "DALVEZA Icon")
 
                         Dim msg As Long
                         msg = MsgBox("Icone changé ! Voulez vous redemarrer l'explorer pour afficher les modifications ?", MsgBoxStyle.YesNo)

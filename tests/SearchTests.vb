@@ -64,7 +64,7 @@ Public Class SearchTests
             Click(form.Label9)
             Assert.Equal("0", form.TextBox7.Text)
             ' That search ends before the site does, or it would report the site down later.
-            WaitFor(Function() Not DirectCast(Field(Field(form, "_HttpStuff"), "T"), Threading.Thread).IsAlive)
+            WaitFor(Function() Not DirectCast(Field(Field(form, "_HttpStuff"), "SearchThread"), Threading.Thread).IsAlive)
             form.Close()
         End Using
     End Sub

@@ -11,7 +11,7 @@ Public Class HttpwebrequestsMain
     ''' Holds only the latest thread. Earlier searches are not stopped, so two can each raise "New
     ''' Links".
     ''' </summary>
-    Private T As System.Threading.Thread = Nothing
+    Private SearchThread As System.Threading.Thread = Nothing
     Private _SearchString As String
 
     Public Property SearchString() As String
@@ -25,8 +25,8 @@ Public Class HttpwebrequestsMain
 
     Public Sub DoAction()
 
-        T = New System.Threading.Thread(AddressOf SearchResultsRequest)
-        T.Start()
+        SearchThread = New System.Threading.Thread(AddressOf SearchResultsRequest)
+        SearchThread.Start()
 
     End Sub
 
