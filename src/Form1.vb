@@ -416,7 +416,7 @@ Partial Public Class Form1
     Private Sub PB_doubleClick(ByVal sender As Object, ByVal e As EventArgs)
         Me.Cursor = Cursors.AppStarting
         For Each ii As IconInfo In IcoList
-            If ii.PbHash = CType(sender, PictureBox).GetHashCode Then
+            If ii.PbHash = sender.GetHashCode Then
                 ' Only the double-clicked entry's bitmap is made, and that is what gets saved.
                 PictureBox6.Image = ii.IconImage.ToBitmap
                 Dim sfd As New SaveFileDialog
